@@ -233,7 +233,7 @@ Partial Public Class Form1
         'Rename custom entry in registry
         DebugNote("CustomICA : rename " & ListView1.SelectedItems(0).Text)
         Dim NewName As String = ""
-        NewName = InputBox("Please type the new name", DefaultText:=ListView1.SelectedItems(0).Text)
+        NewName = InputBox("Please type the new name", DefaultResponse:=ListView1.SelectedItems(0).Text)
         ' InputBox also returns an empty string on Cancel, so cancelling leaves the profile
         ' unchanged.
         If NewName = "" Then Exit Sub
