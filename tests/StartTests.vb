@@ -1,0 +1,53 @@
+' J1-J3: start, connect to a server desktop, debug notes.
+Public Class StartTests
+    Implements IDisposable
+
+    Public Sub New()
+        ResetSettings()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseForm1()
+    End Sub
+
+    <Fact>
+    Public Sub StartReadsServersPortAndConnectionsFromTheRegistry()
+        Settings().SetValue("server", "srvA;srvB")
+        Settings().SetValue("XML", "8080")
+        Settings().CreateSubKey("office").Close()
+        Dim form = StartForm1()
+        Assert.Equal({"srvA", "srvB"}, form.SrvList.Items.Cast(Of String)())
+        Assert.Equal("srvA", form.SrvList.Text)
+        Assert.Equal("8080", form.XMLPort.Text)
+        Assert.Contains("office", form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub ConnectWritesTheIcaFileAndStartsTheLauncher()
+        Dim form = StartForm1()
+        form.SrvList.Text = "srv01"
+        form.DeleteICAFile.Checked = False
+        form.BtnConnect.PerformClick()
+        Dim ica = IcaFile()
+        Assert.Contains(Lines("[srv01]", "Address=srv01", "InitialProgram="), ica)
+        Assert.Contains("HttpBrowserAddress=srv01:80", ica)
+        form.DeleteICAFile.Checked = True
+        form.BtnConnect.PerformClick()
+        Assert.True(LauncherDeleted(Path.Combine(Temp, "DaltaTo.ica")))
+    End Sub
+
+    <Fact>
+    Public Sub DebugSwitchPrintsTheNotes()
+        Dim start As New ProcessStartInfo("mono", """" & GetType(DaltaTo.Form1).Assembly.Location & """ /debug /s:srv01")
+        start.UseShellExecute = False
+        start.RedirectStandardOutput = True
+        Dim output As String
+        Using program = Process.Start(start)
+            output = program.StandardOutput.ReadToEnd()
+            program.WaitForExit()
+        End Using
+        Assert.Contains("-- Target XenApp : srv01", output)
+        Assert.Contains("-- calling ", output)
+    End Sub
+
+End Class
