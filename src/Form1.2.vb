@@ -65,7 +65,7 @@ Partial Public Class Form1
             rootKey = Registry.CurrentUser.OpenSubKey(HKCU, True)
             ' Stored as a string because Load reads it back with a "" default and converts it with
             ' CType.
-            rootKey.SetValue("tab", TabControl1.SelectedIndex, RegistryValueKind.String)
+            rootKey.SetValue("tab", TabControl1.SelectedIndex.ToString, RegistryValueKind.String)
         Catch ex As Exception
             DebugNote("Error : Could save tabindex " + ex.Message)
         End Try

@@ -539,7 +539,7 @@ Module Module1
                 ICAH.WriteLine("ClientAudio=Off")
             Else
                 ICAH.WriteLine("ClientAudio=On")
-                If Form1.CAMLevel.SelectedText <> "" Then ICAH.WriteLine("AudioBandwidthLimit=" & Form1.CAMLevel.SelectedText)
+                If Form1.CAMLevel.Text <> "" Then ICAH.WriteLine("AudioBandwidthLimit=" & Form1.CAMLevel.Text)
             End If
             ' define bit color 
             Select Case Form1.DisplayColor.Text

@@ -32,9 +32,66 @@ Module Session
         Return File.ReadAllText(Path.Combine(Temp, "DaltaTo.ica"))
     End Function
 
+    ' Connects with Form1's Connect button and returns the ICA file it wrote.
+    Public Function Connect(ByVal form As DaltaTo.Form1) As String
+        form.DeleteICAFile.Checked = False
+        form.BtnConnect.PerformClick()
+        Return IcaFile()
+    End Function
+
+    ' Writes the farm file from which the client control stand-in lists a server's applications.
+    Public Sub Farm(ByVal server As String, ByVal ParamArray applications() As String)
+        File.WriteAllLines(Path.Combine(Environment.GetEnvironmentVariable("ICA_FARMS"), server & ".txt"), applications)
+    End Sub
+
+    ' Raises a control's event as the user would, by its protected On<Event> method.
+    Public Sub Raise(ByVal control As Control, ByVal eventName As String, Optional ByVal e As EventArgs = Nothing)
+        control.GetType().GetMethod("On" & eventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
+            Nothing, {If(e, EventArgs.Empty).GetType()}, Nothing).Invoke(control, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ' Runs an action while every modal dialog it opens is answered: by answer when one is given,
+    ' else by the dialog's accept button. Returns what each dialog showed: a message box's text,
+    ' another dialog's caption.
+    Public Function Answering(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim shown As New List(Of String)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                        Dim message = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        shown.Add(If(message Is Nothing, dialog.Text, CStr(message?.GetValue(dialog))))
+                        If answer Is Nothing OrElse message IsNot Nothing Then dialog.AcceptButton.PerformClick() Else answer(dialog)
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
     ' Consecutive lines as the ICA file writers write them.
     Public Function Lines(ByVal ParamArray text() As String) As String
         Return String.Join(Environment.NewLine, text) & Environment.NewLine
+    End Function
+
+    ' Runs DaltaTo.exe with the arguments and returns what it and the launcher printed; when a line
+    ' is awaited, the program is stopped once that line is out (it then waits on a message box).
+    Public Function RunProgram(ByVal arguments As String, Optional ByVal awaited As String = Nothing) As String
+        Dim start As New ProcessStartInfo("stdbuf", "-oL mono """ & GetType(DaltaTo.Form1).Assembly.Location & """ " & arguments)
+        start.UseShellExecute = False
+        start.RedirectStandardOutput = True
+        Dim output As New Text.StringBuilder
+        Using program = Process.Start(start)
+            Dim line As String = program.StandardOutput.ReadLine()
+            While line IsNot Nothing
+                output.AppendLine(line)
+                If awaited IsNot Nothing AndAlso line.Contains(awaited) Then program.Kill() : Exit While
+                line = program.StandardOutput.ReadLine()
+            End While
+            program.WaitForExit()
+        End Using
+        Return output.ToString()
     End Function
 
     ' True once the launcher stand-in has deleted the file, as RemoveICAFile=Yes asks.

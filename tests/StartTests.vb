@@ -38,14 +38,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub DebugSwitchPrintsTheNotes()
-        Dim start As New ProcessStartInfo("mono", """" & GetType(DaltaTo.Form1).Assembly.Location & """ /debug /s:srv01")
-        start.UseShellExecute = False
-        start.RedirectStandardOutput = True
-        Dim output As String
-        Using program = Process.Start(start)
-            output = program.StandardOutput.ReadToEnd()
-            program.WaitForExit()
-        End Using
+        Dim output = RunProgram("/debug /s:srv01")
         Assert.Contains("-- Target XenApp : srv01", output)
         Assert.Contains("-- calling ", output)
     End Sub
