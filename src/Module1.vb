@@ -748,7 +748,7 @@ Module Module1
         ' Removal of the file is always requested, unlike the form path where DeleteICAFile
         ' decides.
         ICAH.WriteLine("RemoveICAFile=Yes")
-        If workregkey.GetValue("BitmapCache", False) = True Then ICAH.WriteLine("EnableSSOnThruICAFile=On")
+        If workregkey.GetValue("SSO", False) = True Then ICAH.WriteLine("EnableSSOnThruICAFile=On")
         '--- this section defines the local parameters
         If workregkey.GetValue("BitmapCache", False) = True Then
             ICAH.WriteLine("PersistentCacheEnabled=On")
@@ -756,9 +756,9 @@ Module Module1
             ' 8192 counts as the default, so a stored 8192 writes no size line.
             If workregkey.GetValue("bitmapsize", 8192) <> 8192 Then ICAH.WriteLine("PersistentCacheSize=" & workregkey.GetValue("bitmapsize"))
         End If
-        If CBool(workregkey.GetValue("proxymode", False)) Then ICAH.WriteLine("ProxyType=Auto")              ' set as Automatically as the proxy tab is not used
+        If CBool(workregkey.GetValue("proxy", False)) Then ICAH.WriteLine("ProxyType=Auto")              ' set as Automatically as the proxy tab is not used
         ' The browser section in XenApp only very old version use socks...
-        If workregkey.GetValue("XML", "0") = 0 Then
+        If workregkey.GetValue("protocol", True) = False Then
             ICAH.WriteLine("TcpBrowserAddress=" & workregkey.GetValue("server"))
         Else
             ICAH.WriteLine("HttpBrowserAddress=" & workregkey.GetValue("server") & ":" & workregkey.GetValue("XML"))
@@ -789,7 +789,7 @@ Module Module1
             ICAH.WriteLine("ConnectionBar=0")
         End If
         'define printscreen capability
-        If workregkey.GetValue("SendPrnScreen", False) = True Then ICAH.WriteLine("AlwaysSendPrintScreen=On")
+        If workregkey.GetValue("PrintScreen", False) = True Then ICAH.WriteLine("AlwaysSendPrintScreen=On")
         'define print management 
         If workregkey.GetValue("CPM", False) = False Then ICAH.WriteLine("CPMAllowed=Off")
         'define drive mapping 
@@ -807,7 +807,7 @@ Module Module1
             ICAH.WriteLine(workregkey.GetValue("pubappname", "") & "=")
             ICAH.WriteLine()
             ICAH.WriteLine("[" & workregkey.GetValue("pubappname", "") & "]")
-            If workregkey.GetValue("bypassLB", False) = True Then
+            If workregkey.GetValue("BypassLB", False) = True Then
                 ' this would force the address to a specific server, bypassing the load balancing
                 ICAH.WriteLine("Address=" & workregkey.GetValue("server"))
             Else
@@ -903,7 +903,7 @@ Module Module1
         If workregkey.GetValue("SLRM", False) = True Then ICAH.WriteLine("ZLMouseMode=1")
         ICAH.WriteLine("TransportDriver=TCP/IP")
         ICAH.WriteLine("WinStationDriver=ICA 3.0")                              ' An obsolete statement but still required by wfclient
-        If workregkey.GetValue("XML", "0") = 0 Then
+        If workregkey.GetValue("protocol", True) = False Then
             ICAH.WriteLine("BrowserProtocol=UDP")
         Else
             ICAH.WriteLine("BrowserProtocol=HTTPonTCP")

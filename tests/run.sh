@@ -4,11 +4,11 @@
 set -e
 cd "$(dirname "$0")/.."
 root=$(pwd)
-for project in stubs/Launcher/Launcher.vbproj stubs/Setup/Setup.vbproj tests/DaltaTo.Tests.vbproj; do
+for project in stubs/Launcher/Launcher.vbproj stubs/Setup/Setup.vbproj stubs/Reg/Reg.vbproj tests/DaltaTo.Tests.vbproj; do
     dotnet build "$project" -nologo -v q >/dev/null
 done
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
-export HOME="$(mktemp -d)"
+export PATH="$root/stubs/Reg:$PATH" HOME="$(mktemp -d)"
 export temp="$HOME/temp" userprofile="$HOME" appdata="$HOME" username=tester ICA_FARMS="$HOME/farms" MONO_IOMAP=all
 mkdir -p "$temp" "$ICA_FARMS"
 mono stubs/Setup/bin/Debug/net48/Setup.exe "$root/stubs/Launcher/bin/Debug/net48/Launcher.exe"

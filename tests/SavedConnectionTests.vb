@@ -1,0 +1,122 @@
+' J13-J16: saved connections, and the rules their launch rests on.
+Public Class SavedConnectionTests
+    Implements IDisposable
+
+    Private ReadOnly form As DaltaTo.Form1
+
+    Public Sub New()
+        ResetSettings()
+        Farm("srv01", "Notepad", "Calculator")
+        form = StartForm1()
+        form.SrvList.Text = "srv01"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseForm1()
+    End Sub
+
+    Private Function Listed() As IEnumerable(Of String)
+        Return form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
+    End Function
+
+    Private Function SaveApplication(ByVal bypass As Boolean) As String
+        form.RdPubApp.Checked = True
+        form.PubAppList.Text = "Notepad"
+        form.DisableLB.Checked = bypass
+        form.BtnSave.PerformClick()
+        Return File.ReadAllText(SaveICAFile4CustomICA("Notepad"))
+    End Function
+
+    Private Sub Selected(ByVal name As String)
+        form.TabControl1.SelectedTab = form.TabPage5
+        form.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name).Selected = True
+    End Sub
+
+    <Fact>
+    Public Sub SaveKeepsEveryValueAndListsTheConnection()
+        form.KBTimer.Value = 40
+        form.ProxyMode.Checked = False
+        form.BtnSave.PerformClick()
+        Dim saved = Settings().OpenSubKey("srv01")
+        Assert.Equal({"srv01", "80", "True", "40", "False", "8192"},
+                     {"server", "XML", "protocol", "KBTimer", "proxy", "bitmapsize"}.Select(Function(n) CStr(saved.GetValue(n))))
+        Assert.Equal(0, saved.GetValue("type"))
+        Assert.Contains("srv01", Listed())
+        Assert.Equal({"The connection already exists." & vbCrLf & "Do you wish to replace it ?"}, Answering(Sub() form.BtnSave.PerformClick()))
+        Assert.Single(Listed().Where(Function(n) n = "srv01"))
+    End Sub
+
+    <Fact>
+    Public Sub CommandLineLaunchesASavedConnection()
+        form.Browser2.Checked = True
+        form.BtnSave.PerformClick()
+        Settings().OpenSubKey("srv01").Flush()
+        Assert.Contains("ICA session srv01: Address=srv01 InitialProgram= BrowserProtocol=UDP BrowserAddress=srv01", RunProgram("/q:srv01"))
+    End Sub
+
+    <Fact>
+    Public Sub LaunchWritesWhatWasSaved()
+        form.Browser2.Checked = True
+        form.ProxyMode.Checked = True
+        form.BitmapCaching.Checked = True
+        form.BtnSave.PerformClick()
+        ' Saved by the properties dialog under the name that it reads.
+        Settings().OpenSubKey("srv01", True).SetValue("PrintScreen", "True")
+        Dim ica = File.ReadAllText(SaveICAFile4CustomICA("srv01"))
+        Assert.Contains(Lines("[srv01]", "Address=srv01", "InitialProgram="), ica)
+        For Each line In {"RemoveICAFile=Yes", "PersistentCacheEnabled=On", "ProxyType=Auto", "TcpBrowserAddress=srv01", "BrowserProtocol=UDP", "AlwaysSendPrintScreen=On"}
+            Assert.Contains(line & Environment.NewLine, ica)
+        Next
+        Assert.DoesNotContain("EnableSSOnThruICAFile", ica)
+    End Sub
+
+    <Fact>
+    Public Sub SavedApplicationLaunchesOverHttpOnItsOwnOrTheChosenServer()
+        Dim balanced = SaveApplication(False)
+        Assert.Contains(Lines("[Notepad]", "Address=Notepad", "InitialProgram=#Notepad"), balanced)
+        Assert.Contains(Lines("HttpBrowserAddress=srv01:80"), balanced)
+        Assert.Contains(Lines("TWIMode = True"), balanced)
+        Answering(Sub() SaveApplication(True))
+        Assert.Contains(Lines("[Notepad]", "Address=srv01", "InitialProgram=#Notepad"), File.ReadAllText(SaveICAFile4CustomICA("Notepad")))
+    End Sub
+
+    <Fact>
+    Public Sub MissingConnectionGivesAnError()
+        Assert.Equal("ERROR", SaveICAFile4CustomICA("ghost"))
+        form.ListView1.Items.Add("ghost", 1)
+        Selected("ghost")
+        Assert.Equal({"Could not create ICA file"}, Answering(Sub() Raise(form.ListView1, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheKeyAndTheEntry()
+        form.BtnSave.PerformClick()
+        Selected("srv01")
+        form.DeleteToolStripMenuItem.PerformClick()
+        Assert.Null(Settings().OpenSubKey("srv01"))
+        Assert.DoesNotContain("srv01", Listed())
+    End Sub
+
+    <Fact>
+    Public Sub RenameMovesTheKey()
+        form.KBTimer.Value = 70
+        form.BtnSave.PerformClick()
+        Settings().OpenSubKey("srv01").Flush()
+        Selected("srv01")
+        Dim shown = Answering(Sub() form.RenameToolStripMenuItem.PerformClick(),
+                              Sub(box)
+                                  box.Controls.OfType(Of TextBox)().Single().Text = "office"
+                                  box.AcceptButton.PerformClick()
+                              End Sub)
+        Assert.Contains("office", Listed())
+        Assert.DoesNotContain("srv01", Listed())
+        Assert.Equal("70", Settings().OpenSubKey("office").GetValue("KBTimer"))
+        ' REG.EXE deletes the old key without being waited for; the key list is read from disk.
+        For i As Integer = 1 To 100
+            If Not Settings().GetSubKeyNames().Contains("srv01") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({"office"}, Settings().GetSubKeyNames())
+    End Sub
+
+End Class
