@@ -198,7 +198,7 @@ Partial Class CustomICAProp
         'RdPubApp
         '
         Me.RdPubApp.AutoSize = True
-        Me.RdPubApp.Location = New System.Drawing.Point(84, 20)
+        Me.RdPubApp.Location = New System.Drawing.Point(100, 20)
         Me.RdPubApp.Name = "RdPubApp"
         Me.RdPubApp.Size = New System.Drawing.Size(138, 17)
         Me.RdPubApp.TabIndex = 1
@@ -208,7 +208,7 @@ Partial Class CustomICAProp
         'rdXD
         '
         Me.rdXD.AutoSize = True
-        Me.rdXD.Location = New System.Drawing.Point(228, 20)
+        Me.rdXD.Location = New System.Drawing.Point(290, 20)
         Me.rdXD.Name = "rdXD"
         Me.rdXD.Size = New System.Drawing.Size(96, 17)
         Me.rdXD.TabIndex = 2
@@ -405,7 +405,7 @@ Partial Class CustomICAProp
         'CDMReadOnly
         '
         Me.CDMReadOnly.AutoSize = True
-        Me.CDMReadOnly.Location = New System.Drawing.Point(179, 19)
+        Me.CDMReadOnly.Location = New System.Drawing.Point(230, 19)
         Me.CDMReadOnly.Name = "CDMReadOnly"
         Me.CDMReadOnly.Size = New System.Drawing.Size(171, 17)
         Me.CDMReadOnly.TabIndex = 1
@@ -429,7 +429,7 @@ Partial Class CustomICAProp
         Me.CAMLevel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CAMLevel.FormattingEnabled = True
         Me.CAMLevel.Items.AddRange(New Object() {"High", "Low", "Medium"})
-        Me.CAMLevel.Location = New System.Drawing.Point(151, 45)
+        Me.CAMLevel.Location = New System.Drawing.Point(180, 45)
         Me.CAMLevel.Name = "CAMLevel"
         Me.CAMLevel.Size = New System.Drawing.Size(105, 21)
         Me.CAMLevel.Sorted = True
@@ -438,7 +438,7 @@ Partial Class CustomICAProp
         'CDMDisableDrives
         '
         Me.CDMDisableDrives.AutoSize = True
-        Me.CDMDisableDrives.Location = New System.Drawing.Point(268, 49)
+        Me.CDMDisableDrives.Location = New System.Drawing.Point(300, 47)
         Me.CDMDisableDrives.Name = "CDMDisableDrives"
         Me.CDMDisableDrives.Size = New System.Drawing.Size(159, 17)
         Me.CDMDisableDrives.TabIndex = 4
@@ -447,9 +447,9 @@ Partial Class CustomICAProp
         '
         'CDMDriveList
         '
-        Me.CDMDriveList.Location = New System.Drawing.Point(433, 47)
+        Me.CDMDriveList.Location = New System.Drawing.Point(490, 45)
         Me.CDMDriveList.Name = "CDMDriveList"
-        Me.CDMDriveList.Size = New System.Drawing.Size(127, 20)
+        Me.CDMDriveList.Size = New System.Drawing.Size(70, 20)
         Me.CDMDriveList.TabIndex = 5
         Me.CDMDriveList.Text = "A,B"
         '
@@ -468,7 +468,7 @@ Partial Class CustomICAProp
         Me.CPM.AutoSize = True
         Me.CPM.Checked = True
         Me.CPM.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CPM.Location = New System.Drawing.Point(197, 79)
+        Me.CPM.Location = New System.Drawing.Point(230, 79)
         Me.CPM.Name = "CPM"
         Me.CPM.Size = New System.Drawing.Size(126, 17)
         Me.CPM.TabIndex = 7
@@ -506,7 +506,7 @@ Partial Class CustomICAProp
         '
         'KBTimer
         '
-        Me.KBTimer.Location = New System.Drawing.Point(125, 19)
+        Me.KBTimer.Location = New System.Drawing.Point(135, 19)
         Me.KBTimer.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
         Me.KBTimer.Name = "KBTimer"
         Me.KBTimer.Size = New System.Drawing.Size(50, 20)
@@ -515,7 +515,7 @@ Partial Class CustomICAProp
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(190, 22)
+        Me.Label8.Location = New System.Drawing.Point(200, 22)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(90, 13)
         Me.Label8.TabIndex = 2
@@ -523,7 +523,7 @@ Partial Class CustomICAProp
         '
         'MouseTimer
         '
-        Me.MouseTimer.Location = New System.Drawing.Point(290, 19)
+        Me.MouseTimer.Location = New System.Drawing.Point(310, 19)
         Me.MouseTimer.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
         Me.MouseTimer.Name = "MouseTimer"
         Me.MouseTimer.Size = New System.Drawing.Size(50, 20)
@@ -542,7 +542,7 @@ Partial Class CustomICAProp
         'SLRMouse
         '
         Me.SLRMouse.AutoSize = True
-        Me.SLRMouse.Location = New System.Drawing.Point(190, 47)
+        Me.SLRMouse.Location = New System.Drawing.Point(200, 47)
         Me.SLRMouse.Name = "SLRMouse"
         Me.SLRMouse.Size = New System.Drawing.Size(171, 17)
         Me.SLRMouse.TabIndex = 5
@@ -552,7 +552,7 @@ Partial Class CustomICAProp
         'BitmapCaching
         '
         Me.BitmapCaching.AutoSize = True
-        Me.BitmapCaching.Location = New System.Drawing.Point(379, 47)
+        Me.BitmapCaching.Location = New System.Drawing.Point(410, 47)
         Me.BitmapCaching.Name = "BitmapCaching"
         Me.BitmapCaching.Size = New System.Drawing.Size(136, 17)
         Me.BitmapCaching.TabIndex = 6

@@ -99,21 +99,23 @@ Public Class SavedConnectionTests
 
     <Fact>
     Public Sub RenameMovesTheKey()
+        ' A name of its own: Mono's registry keeps, for this process, the key that REG.EXE deletes.
+        form.SrvList.Text = "ren01"
         form.KBTimer.Value = 70
         form.BtnSave.PerformClick()
-        Settings().OpenSubKey("srv01").Flush()
-        Selected("srv01")
-        Dim shown = Answering(Sub() form.RenameToolStripMenuItem.PerformClick(),
-                              Sub(box)
-                                  box.Controls.OfType(Of TextBox)().Single().Text = "office"
-                                  box.AcceptButton.PerformClick()
-                              End Sub)
+        Settings().OpenSubKey("ren01").Flush()
+        Selected("ren01")
+        Answering(Sub() form.RenameToolStripMenuItem.PerformClick(),
+                  Sub(box)
+                      box.Controls.OfType(Of TextBox)().Single().Text = "office"
+                      box.AcceptButton.PerformClick()
+                  End Sub)
         Assert.Contains("office", Listed())
-        Assert.DoesNotContain("srv01", Listed())
+        Assert.DoesNotContain("ren01", Listed())
         Assert.Equal("70", Settings().OpenSubKey("office").GetValue("KBTimer"))
         ' REG.EXE deletes the old key without being waited for; the key list is read from disk.
         For i As Integer = 1 To 100
-            If Not Settings().GetSubKeyNames().Contains("srv01") Then Exit For
+            If Not Settings().GetSubKeyNames().Contains("ren01") Then Exit For
             Threading.Thread.Sleep(100)
         Next
         Assert.Equal({"office"}, Settings().GetSubKeyNames())

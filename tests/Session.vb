@@ -23,8 +23,12 @@ Module Session
         Return form
     End Function
 
+    ' Disposes Form1's default instance and the dialogs it opened, so that the next test starts anew.
     Public Sub CloseForm1()
         DaltaTo.My.MyProject.Forms.Form1 = Nothing
+        DaltaTo.My.MyProject.Forms.CustomICAProp = Nothing
+        DaltaTo.My.MyProject.Forms.CustomICAWizard = Nothing
+        DaltaTo.My.MyProject.Forms.About = Nothing
     End Sub
 
     ' Text of %temp%\DaltaTo.ica after a connect with DeleteICAFile unchecked.
@@ -58,10 +62,17 @@ Module Session
         Using timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick,
                 Sub()
-                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                    ' A dialog waiting on a message box of its own is disabled until that is answered.
+                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Enabled).ToList()
+                        If shown.Count > 20 Then dialog.Close() : Continue For
                         Dim message = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         shown.Add(If(message Is Nothing, dialog.Text, CStr(message?.GetValue(dialog))))
-                        If answer Is Nothing OrElse message IsNot Nothing Then dialog.AcceptButton.PerformClick() Else answer(dialog)
+                        ' Answered after the tick, so that a message box the answer opens is answered in turn.
+                        If answer Is Nothing OrElse message IsNot Nothing Then
+                            dialog.BeginInvoke(New Action(AddressOf dialog.AcceptButton.PerformClick))
+                        Else
+                            dialog.BeginInvoke(New Action(Sub() answer(dialog)))
+                        End If
                     Next
                 End Sub
             timer.Start()
