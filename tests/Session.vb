@@ -66,7 +66,7 @@ Module Session
                     For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Enabled).ToList()
                         If shown.Count > 20 Then dialog.Close() : Continue For
                         Dim message = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        shown.Add(If(message Is Nothing, dialog.Text, CStr(message?.GetValue(dialog))))
+                        shown.Add(If(message Is Nothing, dialog.Text, CStr(message.GetValue(dialog))))
                         ' Answered after the tick, so that a message box the answer opens is answered in turn.
                         If answer Is Nothing OrElse message IsNot Nothing Then
                             dialog.BeginInvoke(New Action(AddressOf dialog.AcceptButton.PerformClick))

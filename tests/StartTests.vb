@@ -26,9 +26,7 @@ Public Class StartTests
     Public Sub ConnectWritesTheIcaFileAndStartsTheLauncher()
         Dim form = StartForm1()
         form.SrvList.Text = "srv01"
-        form.DeleteICAFile.Checked = False
-        form.BtnConnect.PerformClick()
-        Dim ica = IcaFile()
+        Dim ica = Connect(form)
         Assert.Contains(Lines("[srv01]", "Address=srv01", "InitialProgram="), ica)
         Assert.Contains("HttpBrowserAddress=srv01:80", ica)
         form.DeleteICAFile.Checked = True

@@ -80,13 +80,17 @@ Namespace AxWFICALib
             props(name) = value
         End Sub
 
+        ' The browser address that BrowserProtocol picks.
+        Private Function BrowserAddress() As String
+            Return If(BrowserProtocol = "HTTPonTCP", HttpBrowserAddress, TCPBrowserAddress)
+        End Function
+
         ' Reads the farm file of the server that the current browser address names; a missing file
         ' throws, as an unreachable browser does. Returns the handle of the enumeration.
         Public Function EnumerateApplications() As Integer
-            Dim browser As String = If(BrowserProtocol = "HTTPonTCP", HttpBrowserAddress, TCPBrowserAddress)
-            Dim server As String = browser.Split(":"c)(0)
+            Dim server As String = BrowserAddress().Split(":"c)(0)
             Dim farm As String = Path.Combine(Environment.GetEnvironmentVariable("ICA_FARMS"), server & ".txt")
-            If Not File.Exists(farm) Then Throw New IOException("No browser answers at " & browser)
+            If Not File.Exists(farm) Then Throw New IOException("No browser answers at " & BrowserAddress())
             enumerations.Add(Array.FindAll(File.ReadAllLines(farm), Function(l) l.Trim() <> ""))
             Return enumerations.Count - 1
         End Function
@@ -109,10 +113,9 @@ Namespace AxWFICALib
             Else
                 size = DesiredHRes & "x" & DesiredVRes
             End If
-            Dim browser As String = If(BrowserProtocol = "HTTPonTCP", HttpBrowserAddress, TCPBrowserAddress)
             Console.WriteLine("ICA session: Address=" & Address & " InitialProgram=" & InitialProgram &
                 " User=" & Username & " Domain=" & Domain & " Size=" & size & " Color=" & DesiredColor.ToString() &
-                " Browser=" & BrowserProtocol & " " & browser & " Printers=" & CPMAllowed & " Drives=" & CDMAllowed &
+                " Browser=" & BrowserProtocol & " " & BrowserAddress() & " Printers=" & CPMAllowed & " Drives=" & CDMAllowed &
                 " Audio=" & ClientAudio & " Password=" & If(props.ContainsKey("Password"), "set", "none"))
         End Sub
     End Class
