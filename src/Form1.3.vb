@@ -250,14 +250,15 @@ Partial Public Class Form1
             siRegCopy.WindowStyle = ProcessWindowStyle.Hidden
             ' reg.exe needs a root-qualified path, hence the HKEY_CURRENT_USER prefix; /s copies
             ' every value and subkey, e.g. COPY "HKEY_CURRENT_USER\<HKCU>\Old"
-            ' "HKEY_CURRENT_USER\<HKCU>\New" /s.
-            siRegCopy.Arguments = "COPY """ & srcValue & """ """ & destValue & """ /s"
+            ' "HKEY_CURRENT_USER\<HKCU>\New" /s /f.
+            ' The window is hidden, so /f is needed here and in the delete below to skip the
+            ' confirmation prompt that would otherwise wait for input no one can see.
+            siRegCopy.Arguments = "COPY """ & srcValue & """ """ & destValue & """ /s /f"
             Dim runRegCopy As Process = Process.Start(siRegCopy)
-            ' The copy must finish before the delete starts, or the source key could be removed
-            ' before it has been copied.
+            ' The copy must finish, and succeed, before the delete starts, or the source key could
+            ' be removed before it has been copied.
             runRegCopy.WaitForExit()
-            ' The window is hidden, so /f is needed to skip the confirmation prompt that would
-            ' otherwise wait for input no one can see.
+            If runRegCopy.ExitCode <> 0 Then Throw New IOException("REG.EXE could not copy the key")
             siRegCopy.Arguments = "DELETE """ & srcValue & """ /f"
             Dim runRegDel As Process = Process.Start(siRegCopy)
 

@@ -29,6 +29,7 @@ Public Class SavedConnectionTests
 
     Private Sub Selected(ByVal name As String)
         form.TabControl1.SelectedTab = form.TabPage5
+        form.ListView1.SelectedItems.Clear()
         form.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name).Selected = True
     End Sub
 
@@ -97,19 +98,27 @@ Public Class SavedConnectionTests
         Assert.DoesNotContain("srv01", Listed())
     End Sub
 
+    ' Renames a listed connection through the Connections tab menu; returns what the dialogs showed.
+    Private Function Rename(ByVal name As String, ByVal newName As String) As List(Of String)
+        Selected(name)
+        Return Answering(Sub() form.RenameToolStripMenuItem.PerformClick(),
+                         Sub(box)
+                             box.Controls.OfType(Of TextBox)().Single().Text = newName
+                             box.AcceptButton.PerformClick()
+                         End Sub)
+    End Function
+
     <Fact>
     Public Sub RenameMovesTheKey()
-        ' A name of its own: Mono's registry keeps, for this process, the key that REG.EXE deletes.
+        ' Names of their own: Mono's registry keeps, for this process, the key that REG.EXE deletes.
         form.SrvList.Text = "ren01"
         form.KBTimer.Value = 70
         form.BtnSave.PerformClick()
         Settings().OpenSubKey("ren01").Flush()
-        Selected("ren01")
-        Answering(Sub() form.RenameToolStripMenuItem.PerformClick(),
-                  Sub(box)
-                      box.Controls.OfType(Of TextBox)().Single().Text = "office"
-                      box.AcceptButton.PerformClick()
-                  End Sub)
+        form.SrvList.Text = "ren02"
+        form.BtnSave.PerformClick()
+        Settings().OpenSubKey("ren02").Flush()
+        Rename("ren01", "office")
         Assert.Contains("office", Listed())
         Assert.DoesNotContain("ren01", Listed())
         Assert.Equal("70", Settings().OpenSubKey("office").GetValue("KBTimer"))
@@ -118,7 +127,13 @@ Public Class SavedConnectionTests
             If Not Settings().GetSubKeyNames().Contains("ren01") Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.Equal({"office"}, Settings().GetSubKeyNames())
+        Assert.Equal({"office", "ren02"}, Settings().GetSubKeyNames().OrderBy(Function(n) n))
+        ' Onto an existing name the values are replaced, with no prompt to wait on; a new casing
+        ' is no new key, so the connection is kept and the rename refused.
+        Assert.DoesNotContain("Error : Could not rename the connection", Rename("ren02", "office"))
+        Assert.Contains("ICA session ren02:", RunProgram("/q:office"))
+        Assert.Contains("Error : Could not rename the connection", Rename("office", "OFFICE"))
+        Assert.Contains("ICA session ren02:", RunProgram("/q:office"))
     End Sub
 
 End Class

@@ -1,6 +1,7 @@
 #!/bin/sh
 # Builds DaltaTo, its stand-ins and the tests, then runs the tests under Mono inside Xvfb, with a
-# scratch HOME (so a registry of their own) and the Windows variables that the start command sets.
+# scratch HOME (so a registry of their own), the Windows variables that the start command sets, and
+# no input (so a prompt of the REG.EXE stand-in gets no answer).
 set -e
 cd "$(dirname "$0")/.."
 root=$(pwd)
@@ -12,4 +13,4 @@ export PATH="$root/stubs/Reg:$PATH" HOME="$(mktemp -d)"
 export temp="$HOME/temp" userprofile="$HOME" appdata="$HOME" username=tester ICA_FARMS="$HOME/farms" MONO_IOMAP=all
 mkdir -p "$temp" "$ICA_FARMS"
 mono stubs/Setup/bin/Debug/net48/Setup.exe "$root/stubs/Launcher/bin/Debug/net48/Launcher.exe"
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/DaltaTo.Tests.dll -parallel none -noshadow "$@"
+xvfb-run -a mono "$runner" tests/bin/Debug/net48/DaltaTo.Tests.dll -parallel none -noshadow "$@" </dev/null

@@ -1,6 +1,7 @@
 ' Stand-in for Windows' REG.EXE, which can't be had here. It knows the two commands DaltaTo runs,
 ' on keys under HKEY_CURRENT_USER of the registry that Mono keeps for this user:
-'   REG COPY "HKEY_CURRENT_USER\source" "HKEY_CURRENT_USER\destination" [/s]   values, and subkeys with /s
+'   REG COPY "HKEY_CURRENT_USER\source" "HKEY_CURRENT_USER\destination" [/s] [/f]   values, and subkeys with /s;
+'       a key onto itself is refused, and an existing destination is overwritten only with /f or a Yes on the console
 '   REG DELETE "HKEY_CURRENT_USER\key" /f                                      the key and all below it
 Module Reg
 
@@ -10,6 +11,11 @@ Module Reg
                 Case "COPY"
                     Using source As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath(args(1)))
                         If source Is Nothing Then Throw New ArgumentException("The system was unable to find the specified registry key.")
+                        If String.Equals(KeyPath(args(1)), KeyPath(args(2)), StringComparison.OrdinalIgnoreCase) Then Throw New ArgumentException("A key can't be copied onto itself.")
+                        If Array.IndexOf(args, "/f") < 0 AndAlso Registry.CurrentUser.OpenSubKey(KeyPath(args(2))) IsNot Nothing Then
+                            Console.Write("Overwrite the values of " & args(2) & " (Yes/No)? ")
+                            If Not If(Console.ReadLine(), "").StartsWith("y", StringComparison.OrdinalIgnoreCase) Then Throw New OperationCanceledException("The operation was cancelled.")
+                        End If
                         Using destination As RegistryKey = Registry.CurrentUser.CreateSubKey(KeyPath(args(2)))
                             Copy(source, destination, Array.IndexOf(args, "/s") > 0)
                         End Using
