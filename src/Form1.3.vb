@@ -19,7 +19,7 @@ Partial Public Class Form1
         End If
 
         If RdPubApp.Checked Then strConnectionName = PubAppList.Text
-        If rdXA.Checked Then strConnectionName = SrvList.Text
+        If rdXA.Checked Or RdXD.Checked Then strConnectionName = SrvList.Text
 
         DebugNote("Checking if " & strConnectionName & " was already saved")
         Dim regkey As Microsoft.Win32.RegistryKey
@@ -116,8 +116,9 @@ Partial Public Class Form1
 
         Catch ex As Exception
             DebugNote("ERROR - Could not write value to registry key " & HKCU & "\" & strConnectionName & " " & ex.Message)
+            MsgBox("Could not save the connection " & strConnectionName, vbCritical)
+            Return
         End Try
-        ' The list entry is added whatever the outcome of the registry writes above.
         Me.ListView1.Items.Add(strConnectionName, 1)
     End Sub
 
@@ -203,12 +204,12 @@ Partial Public Class Form1
                 CustomICAProp.BitmapLocationFolder.Text = ""
             End If
             CustomICAProp.BitmapCacheSize.Value = regkey.GetValue("bitmapsize", 8192)
-            ' 8192 is the default cache size; any other stored size ticks BitmapCacheSizeNew.
-            If CustomICAProp.BitmapCacheSize.Value <> 8192 Then CustomICAProp.BitmapCacheSizeNew.Checked = True
+            ' 8192 is the default cache size and unticks BitmapCacheSizeNew; any other stored size ticks it.
+            CustomICAProp.BitmapCacheSizeNew.Checked = CustomICAProp.BitmapCacheSize.Value <> 8192
             CustomICAProp.CDMReadOnly.Checked = regkey.GetValue("CDMRO", False)
             CustomICAProp.CDMDriveList.Text = regkey.GetValue("CDML", "A,B")
             CustomICAProp.CAM.Checked = regkey.GetValue("CAM", False)
-            If regkey.GetValue("disabledrive", False) = True Then CustomICAProp.CDMDriveList.Visible = True : CustomICAProp.CDMDisableDrives.Checked = True
+            If regkey.GetValue("disabledrive", False) = True Then CustomICAProp.CDMDriveList.Visible = True : CustomICAProp.CDMDisableDrives.Checked = True Else CustomICAProp.CDMDisableDrives.Checked = False
             CustomICAProp.CAMLevel.Text = regkey.GetValue("CAMLevel", "Medium")
         Catch ex As Exception
             DebugNote("ERROR - Could not read registry value " & HKCU & "\" & ListView1.SelectedItems(0).Text & " " & ex.Message)

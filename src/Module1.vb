@@ -765,7 +765,7 @@ Module Module1
         End If
         ' Define the available choices regarding the windows key
         If workregkey.GetValue("WinKey", False) = True Then
-            winkeyremote = workregkey.GetValue("WinKey", "Remote Desktop (Full Screen)")
+            winkeyremote = workregkey.GetValue("WinKeyChoice", "Remote Desktop (Full Screen)")
             ' The three names map to FullScreenOnly 1, 2 and 3. Any other text writes nothing.
             Select Case winkeyremote
                 Case "Local Desktop"
@@ -964,6 +964,7 @@ Module Module1
         End If
         ' encryption and compression are configured
         ICAH.Close()
+        workregkey.Close()
         debugnote("ICAfile created")
         debugnote("SaveICAFile4CustomICA done " & locFile)
         Return locFile

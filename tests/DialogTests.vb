@@ -18,9 +18,10 @@ Public Class DialogTests
         CloseForm1()
     End Sub
 
-    ' Opens the Connections tab menu's Properties of the saved srv01 and answers the dialog.
-    Private Function Properties(ByVal answer As Action(Of DaltaTo.CustomICAProp)) As List(Of String)
-        form.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "srv01").Selected = True
+    ' Opens the Connections tab menu's Properties of a saved connection and answers the dialog.
+    Private Function Properties(ByVal answer As Action(Of DaltaTo.CustomICAProp), Optional ByVal name As String = "srv01") As List(Of String)
+        form.ListView1.SelectedItems.Clear()
+        form.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name).Selected = True
         Return Answering(Sub() form.PropertiesToolStripMenuItem.PerformClick(), Sub(dialog) answer(CType(dialog, DaltaTo.CustomICAProp)))
     End Function
 
@@ -32,6 +33,9 @@ Public Class DialogTests
                        dialog.XASrv.Text = "srv09"
                        dialog.DisplaySize.Text = "1280x1024"
                        dialog.PrintScreen.Checked = True
+                       dialog.CDMDisableDrives.Checked = True
+                       dialog.BitmapCacheSize.Value = 4096
+                       dialog.BitmapCacheSizeNew.Checked = True
                        dialog.BtnOK.PerformClick()
                    End Sub)
         Assert.Equal("srv01", shownServer)
@@ -39,6 +43,15 @@ Public Class DialogTests
         Assert.Contains(Lines("[srv09]", "Address=srv09"), ica)
         Assert.Contains(Lines("DesiredHRes = 1280", "DesiredVRes = 1024"), ica)
         Assert.Contains(Lines("AlwaysSendPrintScreen=On"), ica)
+        ' The next connection shows its own values, not those left in the dialog.
+        form.SrvList.Text = "srv02"
+        Raise(form.BtnSave, "Click")
+        Dim ticked As Boolean() = Nothing
+        Properties(Sub(dialog)
+                       ticked = {dialog.CDMDisableDrives.Checked, dialog.BitmapCacheSizeNew.Checked}
+                       dialog.BtnCancel.PerformClick()
+                   End Sub, "srv02")
+        Assert.Equal({False, False}, ticked)
     End Sub
 
     <Fact>

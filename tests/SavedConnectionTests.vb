@@ -45,6 +45,12 @@ Public Class SavedConnectionTests
         Assert.Contains("srv01", Listed())
         Assert.Equal({"The connection already exists." & vbCrLf & "Do you wish to replace it ?"}, Answering(Sub() form.BtnSave.PerformClick()))
         Assert.Single(Listed().Where(Function(n) n = "srv01"))
+        ' A desktop broker connection is saved under its server's name too.
+        form.SrvList.Text = "vdi01"
+        Answering(Sub() form.RdXD.Checked = True)
+        form.BtnSave.PerformClick()
+        Assert.Equal(2, Settings().OpenSubKey("vdi01").GetValue("type"))
+        Assert.Contains("vdi01", Listed())
     End Sub
 
     <Fact>
@@ -63,9 +69,11 @@ Public Class SavedConnectionTests
         form.BtnSave.PerformClick()
         ' Saved by the properties dialog under the name that it reads.
         Settings().OpenSubKey("srv01", True).SetValue("PrintScreen", "True")
+        Settings().OpenSubKey("srv01", True).SetValue("WinKey", "True")
         Dim ica = File.ReadAllText(SaveICAFile4CustomICA("srv01"))
         Assert.Contains(Lines("[srv01]", "Address=srv01", "InitialProgram="), ica)
-        For Each line In {"RemoveICAFile=Yes", "PersistentCacheEnabled=On", "ProxyType=Auto", "TcpBrowserAddress=srv01", "BrowserProtocol=UDP", "AlwaysSendPrintScreen=On"}
+        For Each line In {"RemoveICAFile=Yes", "PersistentCacheEnabled=On", "ProxyType=Auto", "TcpBrowserAddress=srv01", "BrowserProtocol=UDP", "AlwaysSendPrintScreen=On",
+                        "TransparentKeyPassthrough=FullScreenOnly"}
             Assert.Contains(line & Environment.NewLine, ica)
         Next
         Assert.DoesNotContain("EnableSSOnThruICAFile", ica)
