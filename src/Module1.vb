@@ -326,7 +326,7 @@ Module Module1
             debugnote("calling " & icalocation)
             ' With Wait set to False, Shell returns at once with the process ID in RC and does not
             ' wait for the session to end.
-            RC = Shell(icalocation & " " & newICAFileLocation, AppWinStyle.NormalFocus, False, -1)
+            RC = Shell("""" & icalocation & """ """ & newICAFileLocation & """", AppWinStyle.NormalFocus, False, -1)
         End If
         debugnote("LaunchICASession exit")
     End Sub

@@ -32,6 +32,15 @@ Public Class StartTests
         form.DeleteICAFile.Checked = True
         form.BtnConnect.PerformClick()
         Assert.True(LauncherDeleted(Path.Combine(Temp, "DaltaTo.ica")))
+        ' A temp folder with a space in its name reaches the launcher as one argument.
+        Dim spaced = Directory.CreateDirectory(Path.Combine(Temp, "my temp")).FullName
+        Environment.SetEnvironmentVariable("temp", spaced)
+        Try
+            form.BtnConnect.PerformClick()
+        Finally
+            Environment.SetEnvironmentVariable("temp", Temp)
+        End Try
+        Assert.True(LauncherDeleted(Path.Combine(spaced, "DaltaTo.ica")))
     End Sub
 
     <Fact>
