@@ -17,7 +17,7 @@ Partial Public Class Form1
             For Each it As String In SrvList.Items
                 If serverstring = "" Then
                     serverstring = it
-                Else
+                ElseIf (";" & serverstring & ";").ToLower.Contains(";" & it.ToLower & ";") = False Then
                     serverstring = String.Concat(serverstring, ";", it)
                 End If
             Next
@@ -31,7 +31,7 @@ Partial Public Class Form1
             'add current servername in textbox
             If serverstring = "" Then
                 serverstring = SrvList.Text
-            ElseIf (serverstring <> "") And (serverstring.ToLower.Contains(SrvList.Text.ToLower) = False) Then
+            ElseIf (serverstring <> "") And (SrvList.Text <> "") And ((";" & serverstring & ";").ToLower.Contains(";" & SrvList.Text.ToLower & ";") = False) Then
                 ' The current server is put first because Load selects item 0, so the last one
                 ' used is preselected on the next start.
                 serverstring = String.Concat(SrvList.Text, ";", serverstring)

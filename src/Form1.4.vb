@@ -165,7 +165,7 @@ Partial Public Class Form1
             EnableDesktopViewer.Enabled = True
             CDMReadOnly.Enabled = True
             CDMDynamic.Enabled = True
-            CDMDisableDrives.Enabled = True
+            CDMDisableDrives.Enabled = CDM.Checked
             PrintScreen.Enabled = True
             CPMProperties.Enabled = True
             WinKey.Enabled = True
