@@ -9,7 +9,7 @@ Module Module1
     ''' </summary>
     Public HKCU As String = "Software\Obrotro\DaltaTo"
     ''' <summary>
-    ''' Client executable started by Shell, with the ICA file path appended after one space.
+    ''' Client executable started by Shell, quoted, with the quoted ICA file path after one space.
     ''' </summary>
     Public icalocation As String = ""
     ''' <summary>
@@ -204,16 +204,17 @@ Module Module1
             debugnote("Browser Protocol : " & Form1.AxICAClient1.BrowserProtocol)
             ' Verify the status of the CPM and CDM checkbox, disabling is considered in Form1.vb 
             ' during the startup phase.
-            If Not Form1.CPM.Checked Then Form1.AxICAClient1.CPMAllowed = False
-            If Not Form1.CDM.Checked Then Form1.AxICAClient1.CDMAllowed = False
+            Form1.AxICAClient1.CPMAllowed = Form1.CPM.Checked
+            Form1.AxICAClient1.CDMAllowed = Form1.CDM.Checked
             ' Configure the application
             if Form1.RdPubApp.Checked then
                 Form1.AxICAClient1.InitialProgram = "#" & Form1.PubAppList.text
                 Form1.AxICAClient1.Address = Form1.PubAppList.Text
             else
+                Form1.AxICAClient1.InitialProgram = ""
                 Form1.AxICAClient1.Address = Form1.SrvList.text
             end if
-            If Not Form1.CAM.Checked Then Form1.AxICAClient1.ClientAudio = False
+            Form1.AxICAClient1.ClientAudio = Form1.CAM.Checked
             Form1.AxICAClient1.KeyboardTimer = CInt(Form1.KBTimer.Value)
             Form1.AxICAClient1.MouseTimer = CInt(Form1.MouseTimer.value)
             '

@@ -162,6 +162,15 @@ Public Class MainWindowTests
         Assert.Equal({1280, 1024}, {client.DesiredHRes, client.DesiredVRes})
         Assert.Equal(WFICALib.ICAColorDepth.Color256, client.DesiredColor)
         Assert.False(client.CPMAllowed)
+        ' The next connect takes the choices as they are then.
+        form.RdPubApp.Checked = True
+        form.PubAppList.Text = "Notepad"
+        form.BtnConnect.PerformClick()
+        form.rdXA.Checked = True
+        form.CPM.Checked = True
+        form.BtnConnect.PerformClick()
+        Assert.Equal({"srv01", ""}, {client.Address, client.InitialProgram})
+        Assert.True(client.CPMAllowed)
         form.Pwd.Text = ""
         Raise(form.Pwd, "Leave")
         Assert.Equal(5, form.TabControl1.TabPages.Count)
