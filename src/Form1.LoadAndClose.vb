@@ -77,7 +77,7 @@ Partial Public Class Form1
         Dim rootKey As RegistryKey
         Dim setflag As Boolean
         Dim ServerList As String
-        Dim FirstSRV As String
+        Dim clientCommand As String
         Dim SavedTabIndex As String
         Dim SavedXMLPort As String
         Dim exitFlag As Boolean = False
@@ -252,13 +252,13 @@ Partial Public Class Form1
             ' If the key is missing, OpenSubKey returns Nothing and the next line throws, which
             ' also ends in the fatal exit.
             rootKey = Registry.ClassesRoot.OpenSubKey("WinFrameICA\shell\open\command")
-            FirstSRV = rootKey.GetValue("")
-            DebugNote("icalocation " & FirstSRV)
-            If Not FirstSRV = "" Then
+            clientCommand = rootKey.GetValue("")
+            DebugNote("icalocation " & clientCommand)
+            If Not clientCommand = "" Then
                 ' Drops the first character and the last six. A 40-character value keeps
                 ' characters 1 to 33. A value shorter than 7 characters throws and is treated as
                 ' the fatal "no ICA client" case. An empty value leaves icalocation unchanged.
-                icalocation = FirstSRV.Substring(1, FirstSRV.Length - 7)
+                icalocation = clientCommand.Substring(1, clientCommand.Length - 7)
                 DebugNote("icalocation set to " & icalocation)
             End If
         Catch ex As Exception

@@ -63,7 +63,7 @@ Module Module1
         Dim enumICA As Integer = 0
         Dim AppCount As Integer = 0
         Dim appidx As Integer = 0
-        Dim errname As String = ""
+        Dim appName As String = ""
         debugnote("Enter GetListPubApps()")
         errcode = 0
         ' Every return below restores the arrow cursor and hides the bar. A new exit path needs
@@ -142,10 +142,10 @@ Module Module1
             ' ends the loop with code 2, and names already added stay in target.
             For appidx = 0 To AppCount
                 bar.Value = appidx
-                errname = Form1.AxICAClient1.GetEnumNameByIndex(enumICA, appidx)
-                If errname <> "" Then
-                    target.Items.Add(errname)
-                    debugnote("Adding " & errname)
+                appName = Form1.AxICAClient1.GetEnumNameByIndex(enumICA, appidx)
+                If appName <> "" Then
+                    target.Items.Add(appName)
+                    debugnote("Adding " & appName)
                 End If
             Next
         Catch ec As Exception
