@@ -233,8 +233,7 @@ Partial Public Class Form1
     Private Sub RenameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameToolStripMenuItem.Click
         'Rename custom entry in registry
         DebugNote("CustomICA : rename " & ListView1.SelectedItems(0).Text)
-        Dim NewName As String = ""
-        NewName = InputBox("Please type the new name", DefaultResponse:=ListView1.SelectedItems(0).Text)
+        Dim NewName As String = InputBox("Please type the new name", DefaultResponse:=ListView1.SelectedItems(0).Text)
         ' InputBox also returns an empty string on Cancel, so cancelling leaves the profile
         ' unchanged.
         If NewName = "" Then Exit Sub
@@ -261,7 +260,7 @@ Partial Public Class Form1
             runRegCopy.WaitForExit()
             If runRegCopy.ExitCode <> 0 Then Throw New IOException("REG.EXE could not copy the key")
             siRegCopy.Arguments = "DELETE """ & srcValue & """ /f"
-            Dim runRegDel As Process = Process.Start(siRegCopy)
+            Process.Start(siRegCopy)
 
             ' Success is judged only by the new key existing; if OpenSubKey returns Nothing,
             ' reading .Name throws and the catch reports failure.
@@ -368,9 +367,7 @@ Partial Public Class Form1
 
 #Region "CreateICA"
     Private Sub BtnCreateICA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnCreateICA.Click
-        Dim strIcaFileName As String
         Dim fichierICA As String
-        Dim Filercode As Windows.Forms.DialogResult
 
         If SrvList.Text <> "" Then
             SaveFileDialog1.InitialDirectory = Environ("userprofile")
@@ -381,10 +378,8 @@ Partial Public Class Form1
             ' When the published app option is on, its name replaces the server name as the
             ' default file name.
             If RdPubApp.Checked Then SaveFileDialog1.FileName = PubAppList.Text
-            Filercode = SaveFileDialog1.ShowDialog()
-            If Filercode = Windows.Forms.DialogResult.OK Then
-                strIcaFileName = SaveFileDialog1.FileName
-                fichierICA = SaveICAFile(strIcaFileName)
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                fichierICA = SaveICAFile(SaveFileDialog1.FileName)
                 ' The confirmation is shown only if the returned path exists on disk.
                 If File.Exists(fichierICA) Then MsgBox("File saved in " & fichierICA, vbInformation)
             End If
@@ -400,8 +395,7 @@ Partial Public Class Form1
         If BitmapLocation.Checked Then
             FolderBrowserDialog1.Description = "Bitmap Caching : Please select a folder"
             If Directory.Exists(Environ("appdata") & "\ICAClient\Cache") Then FolderBrowserDialog1.SelectedPath = Environ("appdata") & "\ICAClient\Cache"
-            Dim Filercode As Windows.Forms.DialogResult = FolderBrowserDialog1.ShowDialog()
-            If Filercode = Windows.Forms.DialogResult.OK Then
+            If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 BitmapLocationFolder.Text = FolderBrowserDialog1.SelectedPath
             Else
                 ' Unticking here raises CheckedChanged again, and the Else branch then clears the

@@ -344,7 +344,6 @@ Module Module1
         '
         Dim locFile As String                                                ' location of the temporary ICA File
         Dim ICAH As StreamWriter                                            ' ICA file handle
-        Dim RandomNumber As New Random
         Dim idxHK As Integer                                                                ' index used to loop through the keypad
         debugnote("SaveICAFIle enter")
         If F2Save <> "" Then
@@ -656,7 +655,7 @@ Module Module1
             ' HKEY Local machine/Software/Obrotro/ICA Client/EncryptionLevel/ EncRC5-128: Setting this value to 1 forces the encryption to this breach between the client and the WI (Web Interface)
             ' Another solution is to specify in Web Interface (Server Farm setting) the EncryptionLevel option identified below
             If Form1.SecureICA.Text = "Basic" Then
-                ICAH.WriteLine("EncryptionLevelSession=" & "Encrypt")
+                ICAH.WriteLine("EncryptionLevelSession=Encrypt")
                 ICAH.WriteLine("[Encrypt]")
                 ICAH.WriteLine("DriverNameWin32=PDCRYPTN.DLL")
                 ICAH.WriteLine("DriverNameWin16=PDCRYPTW.DLL")
@@ -717,7 +716,7 @@ Module Module1
         debugnote("SaveICAFile4CustomICA enter - connection : " & customica)
         ' Random.Next(20) gives 0 to 19, so only 20 names, launch0.ica to launch19.ica, are used.
         ' A later draw of the same number overwrites the earlier file.
-        locFile = Environ("temp") & "\launch" & Int(RandomNumber.Next(20)) & ".ica"
+        locFile = Environ("temp") & "\launch" & RandomNumber.Next(20) & ".ica"
 
         Try
             ' The key is opened read-only. A missing profile gives Nothing, which is handled
@@ -924,7 +923,7 @@ Module Module1
         ' HKEY Local machine/Software/Obrotro/ICA Client/EncryptionLevel/ EncRC5-128: Setting this value to 1 forces the encryption to this breach between the client and the WI (Web Interface)
         ' Another solution is to specify in Web Interface (Server Farm setting) the EncryptionLevel option identified below
         If workregkey.GetValue("SecureICA", "Basic") = "Basic" Then
-            ICAH.WriteLine("EncryptionLevelSession=" & "Encrypt")
+            ICAH.WriteLine("EncryptionLevelSession=Encrypt")
             ICAH.WriteLine("[Encrypt]")
             ICAH.WriteLine("DriverNameWin32=PDCRYPTN.DLL")
             ICAH.WriteLine("DriverNameWin16=PDCRYPTW.DLL")
