@@ -1,4 +1,4 @@
-' J17-J19: the properties dialog, the wizard and About.
+' The properties dialog, the wizard and About.
 Public Class DialogTests
     Implements IDisposable
 

@@ -1,4 +1,4 @@
-' J4-J12: the main window's jobs, and the branches they rest on.
+' The main window's jobs, and the branches they rest on.
 Public Class MainWindowTests
     Implements IDisposable
 

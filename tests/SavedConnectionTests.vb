@@ -1,4 +1,4 @@
-' J13-J16: saved connections, and the rules their launch rests on.
+' Saved connections, and the rules their launch rests on.
 Public Class SavedConnectionTests
     Implements IDisposable
 

@@ -1,4 +1,4 @@
-' J1-J3: start, connect to a server desktop, debug notes.
+' Start, connect to a server desktop, debug notes.
 Public Class StartTests
     Implements IDisposable
 
